@@ -10,6 +10,7 @@ Imports System.Text
 
 Partial Class NS_NSBedSoresentryform
     Inherits System.Web.UI.Page
+    Implements IRequiresSessionState
     Dim _genFun As New GenFunction
 
     ''' <summary>
@@ -405,15 +406,7 @@ Partial Class NS_NSBedSoresentryform
     End Sub
 
     Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
-        ' When set, the script is wrapped in a jQuery document-ready handler, so it runs only
-        ' after the page markup exists.
-        If addScriptTag Then
-            Script = "$(document).ready(function() {   " & Script & "});"
-        End If
-        ' ScriptManager skips a second block registered under the same type and key, so each key
-        ' is the current second plus a Rnd value. Calls made in the same second then still get
-        ' different keys, and every script is emitted.
-        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
+        _genFun.RunScript(Me, Script, addScriptTag)
     End Sub
 
     Protected Sub btnSave_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.ServerClick
