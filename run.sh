@@ -1,5 +1,6 @@
 #!/usr/bin/env bash
 # Builds and serves the Bed Sores Entry Form: Mono's fastcgi-mono-server4 behind nginx.
+#   bash run.sh install install the Debian and npm packages that are missing
 #   bash run.sh start   build, create the database if there is none, serve src/ on 127.0.0.1:${PORT:-8080}
 #                       until Ctrl+C
 #   bash run.sh test    build, serve a copy of the site with a fresh database on ports of its own,
@@ -7,7 +8,6 @@
 # Each command stops only the processes it started, by process id.
 set -euo pipefail
 root=$(cd "$(dirname "$0")" && pwd)
-export MONO_IOMAP=all
 
 install_missing() {
     local need=()
@@ -15,6 +15,7 @@ install_missing() {
     command -v fastcgi-mono-server4 >/dev/null || need+=(mono-fastcgi-server4)
     command -v nginx >/dev/null || need+=(nginx-light)
     command -v sqlite3 >/dev/null || need+=(sqlite3)
+    command -v curl >/dev/null || need+=(curl)
     command -v x86_64-w64-mingw32-windres >/dev/null || need+=(binutils-mingw-w64-x86-64)
     [ -e /usr/lib/mono/4.5/Mono.Data.Sqlite.dll ] || need+=(libmono-sqlite4.0-cil libsqlite3-0)
     [ -e /usr/lib/mono/4.5/System.Web.Extensions.dll ] || need+=(libmono-system-web-extensions4.0-cil)
@@ -90,10 +91,14 @@ build() {
 }
 
 case "${1:-}" in
+install)
+    install_missing
+    ;;
 start)
     port=${PORT:-8080}
     build
     trap stop EXIT
+    trap "exit 130" INT TERM
     serve "$root/src" "$port"
     echo "Sign in:  http://127.0.0.1:$port/Login.aspx?UserCode=NURSE1&hocode=H1&ReturnUrl=/NS/NSBedSoresentryform.aspx%3FPt_No%3DP1%26IpNo%3DIP1%26DoCode%3DD1"
     echo "The page: http://127.0.0.1:$port/NS/NSBedSoresentryform.aspx?Pt_No=P1&IpNo=IP1&DoCode=D1"
@@ -109,13 +114,14 @@ test)
     mkdir "$site/App_Data"
     cp "$root/src/App_Data/Schema.sql" "$site/App_Data/"
     ln -s "$root/src/node_modules" "$site/node_modules"
-    trap stop EXIT
+    trap 'stop; rm -rf "$site"' EXIT
+    trap "exit 130" INT TERM
     serve "$site" "$port"
     BEDSORES_URL="http://127.0.0.1:$port" BEDSORES_SITE="$site" \
         mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe "$root/tests/bin/Tests.dll"
     ;;
 *)
-    echo "usage: bash run.sh start|test" >&2
+    echo "usage: bash run.sh install|start|test" >&2
     exit 2
     ;;
 esac
