@@ -1,5 +1,3 @@
-Imports Cylaza.Sysatro.CAS.Core
-
 Namespace Cylaza.Sysatro.CAS.Domain
     Public Class NSBedSoresentryformBLL
 
@@ -19,7 +17,7 @@ Namespace Cylaza.Sysatro.CAS.Domain
         ''' Mode "S" adds a new entry; mode "E" updates entry dto.slno of the admission.
         ''' Returns whether an entry was written.
         ''' </summary>
-        Public Function SaveBedSoresDetails(ByVal dto As NSBedSoresentryformDto, ByVal mode As String) As Boolean
+        Public Function SaveBedSoresDetails(ByVal dto As Core.NSBedSoresentryformDto, ByVal mode As String) As Boolean
             Dim values As Object() = {
                 "BSC_DIAGNOSIS", dto.Diagnosis, "BSC_HISTORYOFPATIENT", dto.HistoryofPatient,
                 "BSN_BRADENSCALESCORE", dto.BradenScore, "BSC_DAILYSKININSPECTION", dto.DailySkinInspect,
