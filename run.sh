@@ -57,6 +57,7 @@ http {
         root $site;
         location /node_modules/ { }
         location /Img/ { }
+        location ~* ^/(app_data|bin)/ { return 404; }
         location = /jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css {
             alias $site/node_modules/jquery-ui/dist/themes/cupertino/jquery-ui.css;
         }
