@@ -41,6 +41,7 @@ serve() {
     chmod 755 "$run"
     cat > "$run/nginx.conf" <<CONF
 daemon off;
+user $(id -un);
 pid $run/nginx.pid;
 error_log $run/nginx-error.log;
 events {}

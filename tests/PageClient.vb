@@ -67,7 +67,7 @@ Public Class PageClient
         Return If(found.Success, found.Groups(1).Value, Nothing)
     End Function
 
-    Private Function Send(ByVal url As String, ByVal body As String) As String
+    Public Function Send(ByVal url As String, ByVal body As String) As String
         Dim request As HttpWebRequest = WebRequest.Create(url)
         request.CookieContainer = Cookies
         request.AllowAutoRedirect = False

@@ -97,6 +97,13 @@ Public Class PageTests
             Assert.Contains("function " & name, head)
         Next
         Assert.Contains("BedSoresReport.aspx?PT_NO=P7' + ""&DoCode="" + 'D7' + ""&IP_NO="" + 'IP7'", head)
+        Dim links As String() = Regex.Matches(head, "(?:src|href)=""([^""]*(?:node_modules|jqueryui)/[^""]*)""").Cast(Of Match)().
+            Select(Function(link) link.Groups(1).Value).Distinct().ToArray()
+        Assert.Equal(4, links.Length)
+        For Each link As String In links.Concat({"../Img/Edit.png"})
+            client.Send(New Uri(New Uri(PageClient.BaseUrl & "/NS/"), link).ToString(), Nothing)
+            Assert.True(client.Status = HttpStatusCode.OK, link & " is not served")
+        Next
     End Sub
 
     <Fact>
