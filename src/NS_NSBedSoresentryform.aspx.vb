@@ -337,8 +337,9 @@ Partial Class NS_NSBedSoresentryform
     End Function
 
     ''' <summary>
-    ''' Resets the form for a new entry. txtDiagnosis is not cleared, so the diagnosis loaded on the
-    ''' first request stays. hdnslno is emptied, so no earlier entry is referenced.
+    ''' Resets the form for a new entry, and before an earlier entry is opened. txtDiagnosis is not
+    ''' cleared, so the diagnosis loaded on the first request stays. hdnslno is emptied, so no earlier
+    ''' entry is referenced.
     ''' </summary>
     Private Sub ClearControls()
         txtHistory.Value = ""
@@ -449,8 +450,9 @@ Partial Class NS_NSBedSoresentryform
     End Sub
 
     ''' <summary>
-    ''' The item's CommandArgument carries the entry's slno. Storing it in hdnslno lets a later save
-    ''' target that entry.
+    ''' The item's CommandArgument carries the entry's slno. The form is cleared first, as for a new
+    ''' entry, so a field other than txtDiagnosis that the entry leaves null or unflagged keeps no
+    ''' earlier value. Storing the slno in hdnslno lets a later save target that entry.
     ''' </summary>
     Protected Sub RptBedsoreDetails_ItemCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles RptBedsoreDetails.ItemCommand
         Dim editOrdNo As Integer = 0
@@ -461,6 +463,7 @@ Partial Class NS_NSBedSoresentryform
                 divprevious.Visible = False
                 tabs.Visible = True
                 RptBedsoreDetails.Visible = False
+                ClearControls()
                 hdnslno.Value = slno.ToString.Trim
                 LoadBedSoresDetails(slno)
                 RunScript("$('#btnclose').hide();", True)

@@ -176,6 +176,13 @@ Public Class PageTests
         Assert.Equal("E", client.Value("hdnedit"))
         Assert.Equal(Rows(ptNo, ipNo).Rows(0)("BSN_SLNO").ToString(), client.Value("hdnslno"))
         Assert.Contains("$('#btnPrint').show();", client.Html)
+        ' Reopened after typing into the form: the unflagged "any other" text is not kept, nor saved.
+        client.Open(ptNo, ipNo)
+        client.PostBack("btnviewprev", Entry(Function(i) True))
+        client.ViewRow(0)
+        Assert.Equal("", client.Value("txtchkanyother"))
+        client.PostBack("btnSave")
+        Assert.Equal("", Rows(ptNo, ipNo).Rows(0)("BSC_CONTFACTSOTHER"))
     End Sub
 
     <Fact>
