@@ -19,7 +19,7 @@ Partial Class NS_NSBedSoresentryform
     ''' </summary>
     Private Sub LoadDiagnosis()
         Dim objDiabetes As New Cylaza.Sysatro.CAS.Domain.IpDiagnosisBLL
-        Dim dtdiagno As New DataTable, flgcoron As Boolean = False
+        Dim dtdiagno As New DataTable
         Dim _sb As New StringBuilder
 
 
@@ -56,7 +56,6 @@ Partial Class NS_NSBedSoresentryform
     ''' </summary>
     Private Sub LoadDetails()
         Dim objgeneraladvice As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
-        Dim objIpeducation As New Cylaza.Sysatro.CAS.Core.NSBedSoresentryformDto
         Dim dt As New DataTable
         Try
             dt = objgeneraladvice.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), "")
@@ -78,7 +77,6 @@ Partial Class NS_NSBedSoresentryform
     ''' </summary>
     Private Sub LoadBedSoresDetails(ByVal slno As String)
         Dim objrt As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
-        Dim objrt1 As New Cylaza.Sysatro.CAS.Core.NSBedSoresentryformDto
         Dim dt As New DataTable
         Try
             dt = objrt.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), slno)
@@ -455,10 +453,8 @@ Partial Class NS_NSBedSoresentryform
     ''' earlier value. Storing the slno in hdnslno lets a later save target that entry.
     ''' </summary>
     Protected Sub RptBedsoreDetails_ItemCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles RptBedsoreDetails.ItemCommand
-        Dim editOrdNo As Integer = 0
         Select Case e.CommandName
             Case "ViewRow"
-                Dim objIPMedicine As New Cylaza.Sysatro.CAS.Domain.IPMedicineRequestBLL
                 Dim slno As String = e.CommandArgument.ToString
                 divprevious.Visible = False
                 tabs.Visible = True
