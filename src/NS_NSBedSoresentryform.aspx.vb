@@ -18,13 +18,13 @@ Partial Class NS_NSBedSoresentryform
     ''' ICC_ORGICDCODE is used when it is present; otherwise ICD_CODE is used.
     ''' </summary>
     Private Sub LoadDiagnosis()
-        Dim objDiabetes As New Cylaza.Sysatro.CAS.Domain.IpDiagnosisBLL
+        Dim objDiagnosis As New Cylaza.Sysatro.CAS.Domain.IpDiagnosisBLL
         Dim dtdiagno As New DataTable
         Dim _sb As New StringBuilder
 
 
         Try
-            dtdiagno = objDiabetes.GetAllDiagnosis(Request("IpNo"), Request("Pt_No"))
+            dtdiagno = objDiagnosis.GetAllDiagnosis(Request("IpNo"), Request("Pt_No"))
             If dtdiagno.Rows.Count > 0 Then
                 For Each dr As DataRow In dtdiagno.Rows
                     ' A row with no ICD_CODE or no ICD_DESC is left out. When there are no rows,
@@ -55,10 +55,10 @@ Partial Class NS_NSBedSoresentryform
     ''' loader that LoadBedSoresDetails uses for a single entry.
     ''' </summary>
     Private Sub LoadDetails()
-        Dim objgeneraladvice As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
+        Dim objBedSores As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
         Dim dt As New DataTable
         Try
-            dt = objgeneraladvice.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), "")
+            dt = objBedSores.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), "")
             RptBedsoreDetails.Visible = True
             divprevious.Visible = True
             RptBedsoreDetails.DataSource = dt
@@ -76,10 +76,10 @@ Partial Class NS_NSBedSoresentryform
     ''' their column is not null; otherwise they keep what they already held.
     ''' </summary>
     Private Sub LoadBedSoresDetails(ByVal slno As String)
-        Dim objrt As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
+        Dim objBedSores As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
         Dim dt As New DataTable
         Try
-            dt = objrt.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), slno)
+            dt = objBedSores.LoadBedSoresDetails(Request("Pt_No"), Request("IpNo"), slno)
             If dt.Rows.Count > 0 Then
                 If Not IsDBNull(dt.Rows(0)("BSC_DIAGNOSIS")) Then
                     txtDiagnosis.Value = dt.Rows(0)("BSC_DIAGNOSIS").ToString.Trim
@@ -273,64 +273,64 @@ Partial Class NS_NSBedSoresentryform
     ''' Copies every form field into the DTO and returns the save result from the business layer.
     ''' </summary>
     Private Function SaveBedSoresDetails() As Boolean
-        Dim objrt As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
-        Dim objrt1 As New Cylaza.Sysatro.CAS.Core.NSBedSoresentryformDto
+        Dim objBedSores As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
+        Dim objBedSoresDto As New Cylaza.Sysatro.CAS.Core.NSBedSoresentryformDto
         Dim flag As Boolean
         ' This method has no Try. A missing PT_NO, IpNo or DoCode request value, or a missing
         ' UserCode or hocode session entry, throws here before anything is saved. Request lookups
         ' ignore case, so "PT_NO" finds the same value as "Pt_No".
-        objrt1.PT_NO = Request("PT_NO").ToString.Trim
-        objrt1.IP_NO = Request("IpNo").ToString.Trim
-        objrt1.UserCode = Session("UserCode").ToString.Trim
-        objrt1.MultiHospitalCode = Session("hocode").ToString
-        objrt1.DoCode = Request("DoCode").ToString.Trim
-        objrt1.Diagnosis = txtDiagnosis.Value.Trim.ToString
-        objrt1.HistoryofPatient = txtHistory.Value.ToString.Trim
-        objrt1.BradenScore = txtBradenScore.Value.ToString.Trim
+        objBedSoresDto.PT_NO = Request("PT_NO").ToString.Trim
+        objBedSoresDto.IP_NO = Request("IpNo").ToString.Trim
+        objBedSoresDto.UserCode = Session("UserCode").ToString.Trim
+        objBedSoresDto.MultiHospitalCode = Session("hocode").ToString
+        objBedSoresDto.DoCode = Request("DoCode").ToString.Trim
+        objBedSoresDto.Diagnosis = txtDiagnosis.Value.Trim.ToString
+        objBedSoresDto.HistoryofPatient = txtHistory.Value.ToString.Trim
+        objBedSoresDto.BradenScore = txtBradenScore.Value.ToString.Trim
         ' Needs a selected item. ClearControls selects "2" on the first load and on a new entry,
         ' so SelectedItem is set unless a loaded record held a value that is not in the list.
-        objrt1.DailySkinInspect = RBtn_DailyskinInspec.SelectedItem.Value
+        objBedSoresDto.DailySkinInspect = RBtn_DailyskinInspec.SelectedItem.Value
         ' Flags are sent as the strings "1" or "0". LoadBedSoresDetails reads them back by
         ' comparing each column to 1.
-        objrt1.SacrumRT = IIf(chksacrumRT.Checked = True, "1", "0")
-        objrt1.SacrumLT = IIf(ChksacrumLT.Checked = True, "1", "0")
-        objrt1.TrochanterRT = IIf(chktrochanterRT.Checked = True, "1", "0")
-        objrt1.TrochanterLT = IIf(chktrochanterLT.Checked = True, "1", "0")
-        objrt1.LateralMalleolusRT = IIf(chklatermallRT.Checked = True, "1", "0")
-        objrt1.LateralMalleolusLT = IIf(chklatermallLT.Checked = True, "1", "0")
-        objrt1.IschiumRT = IIf(chkischiumRT.Checked = True, "1", "0")
-        objrt1.IschiumLT = IIf(chkischiumLT.Checked = True, "1", "0")
-        objrt1.ElbowRT = IIf(chkelbowRT.Checked = True, "1", "0")
-        objrt1.ElbowLT = IIf(chkelbowLT.Checked = True, "1", "0")
-        objrt1.Length = txtlength.Value.Trim
-        objrt1.Width = txtwidth.Value.Trim
-        objrt1.Pressureulcer = txtulcer.Value.ToString.Trim
-        objrt1.Stage1 = IIf(chkstage1.Checked = True, "1", "0")
-        objrt1.Stage2 = IIf(chkstage2.Checked = True, "1", "0")
-        objrt1.Stage3 = IIf(chkstage3.Checked = True, "1", "0")
-        objrt1.Stage4 = IIf(chkstage4.Checked = True, "1", "0")
-        objrt1.Dark = IIf(chkdark.Checked = True, "1", "0")
-        objrt1.Discolored = IIf(chkdiscolored.Checked = True, "1", "0")
-        objrt1.Erythematous = IIf(chkerythematous.Checked = True, "1", "0")
-        objrt1.Intact = IIf(chkintact.Checked = True, "1", "0")
-        objrt1.Swollen = IIf(chkswollen.Checked = True, "1", "0")
-        objrt1.chkskinother = IIf(chkother.Checked = True, "1", "0")
-        objrt1.skinother = txtskinother.Value.ToString.Trim
-        objrt1.Bedridden = IIf(chkbedridden.Checked = True, "1", "0")
-        objrt1.MovmentRestriced = IIf(chkmovementRestricted.Checked = True, "1", "0")
-        objrt1.UrinaryIncontinence = IIf(chkurinary.Checked = True, "1", "0")
-        objrt1.Nutrition = IIf(chknutrition.Checked = True, "1", "0")
-        objrt1.PronounceBony = IIf(chkpronounce.Checked = True, "1", "0")
-        objrt1.ChkContFactOther = IIf(chkanyother.Checked = True, "1", "0")
-        objrt1.ContFactOther = txtchkanyother.Value.ToString.Trim
-        objrt1.PositionChanging = txtpositionchanging.Value.ToString.Trim
-        objrt1.PRD = txtPRD.Value.ToString.Trim
-        objrt1.PatientOutcome = txtpatientoutcome.Value.ToString.Trim
-        objrt1.anyother = txtAnyOther.Value.ToString.Trim
-        objrt1.slno = hdnslno.Value.ToString.Trim
+        objBedSoresDto.SacrumRT = IIf(chksacrumRT.Checked = True, "1", "0")
+        objBedSoresDto.SacrumLT = IIf(ChksacrumLT.Checked = True, "1", "0")
+        objBedSoresDto.TrochanterRT = IIf(chktrochanterRT.Checked = True, "1", "0")
+        objBedSoresDto.TrochanterLT = IIf(chktrochanterLT.Checked = True, "1", "0")
+        objBedSoresDto.LateralMalleolusRT = IIf(chklatermallRT.Checked = True, "1", "0")
+        objBedSoresDto.LateralMalleolusLT = IIf(chklatermallLT.Checked = True, "1", "0")
+        objBedSoresDto.IschiumRT = IIf(chkischiumRT.Checked = True, "1", "0")
+        objBedSoresDto.IschiumLT = IIf(chkischiumLT.Checked = True, "1", "0")
+        objBedSoresDto.ElbowRT = IIf(chkelbowRT.Checked = True, "1", "0")
+        objBedSoresDto.ElbowLT = IIf(chkelbowLT.Checked = True, "1", "0")
+        objBedSoresDto.Length = txtlength.Value.Trim
+        objBedSoresDto.Width = txtwidth.Value.Trim
+        objBedSoresDto.Pressureulcer = txtulcer.Value.ToString.Trim
+        objBedSoresDto.Stage1 = IIf(chkstage1.Checked = True, "1", "0")
+        objBedSoresDto.Stage2 = IIf(chkstage2.Checked = True, "1", "0")
+        objBedSoresDto.Stage3 = IIf(chkstage3.Checked = True, "1", "0")
+        objBedSoresDto.Stage4 = IIf(chkstage4.Checked = True, "1", "0")
+        objBedSoresDto.Dark = IIf(chkdark.Checked = True, "1", "0")
+        objBedSoresDto.Discolored = IIf(chkdiscolored.Checked = True, "1", "0")
+        objBedSoresDto.Erythematous = IIf(chkerythematous.Checked = True, "1", "0")
+        objBedSoresDto.Intact = IIf(chkintact.Checked = True, "1", "0")
+        objBedSoresDto.Swollen = IIf(chkswollen.Checked = True, "1", "0")
+        objBedSoresDto.chkskinother = IIf(chkother.Checked = True, "1", "0")
+        objBedSoresDto.skinother = txtskinother.Value.ToString.Trim
+        objBedSoresDto.Bedridden = IIf(chkbedridden.Checked = True, "1", "0")
+        objBedSoresDto.MovmentRestriced = IIf(chkmovementRestricted.Checked = True, "1", "0")
+        objBedSoresDto.UrinaryIncontinence = IIf(chkurinary.Checked = True, "1", "0")
+        objBedSoresDto.Nutrition = IIf(chknutrition.Checked = True, "1", "0")
+        objBedSoresDto.PronounceBony = IIf(chkpronounce.Checked = True, "1", "0")
+        objBedSoresDto.ChkContFactOther = IIf(chkanyother.Checked = True, "1", "0")
+        objBedSoresDto.ContFactOther = txtchkanyother.Value.ToString.Trim
+        objBedSoresDto.PositionChanging = txtpositionchanging.Value.ToString.Trim
+        objBedSoresDto.PRD = txtPRD.Value.ToString.Trim
+        objBedSoresDto.PatientOutcome = txtpatientoutcome.Value.ToString.Trim
+        objBedSoresDto.anyother = txtAnyOther.Value.ToString.Trim
+        objBedSoresDto.slno = hdnslno.Value.ToString.Trim
         ' hdnedit gives the save mode: "S" on a first load or a new entry, "E" after an earlier
         ' entry has been opened. In "E" mode, hdnslno names the entry being saved.
-        flag = objrt.SaveBedSoresDetails(objrt1, hdnedit.Value)
+        flag = objBedSores.SaveBedSoresDetails(objBedSoresDto, hdnedit.Value)
         Return flag
     End Function
 
