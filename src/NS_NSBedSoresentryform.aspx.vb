@@ -31,9 +31,9 @@ Partial Class NS_NSBedSoresentryform
                     ' txtDiagnosis keeps its current value.
                     If Not IsDBNull(dr("ICD_CODE")) And Not IsDBNull(dr("ICD_DESC")) Then
                         If Not IsDBNull(dr("ICC_ORGICDCODE")) Then
-                            _sb.AppendLine(dr("ICD_DESC") & "(" & (dr("ICC_ORGICDCODE")).ToString.Trim & ")")
+                            _sb.AppendLine(dr("ICD_DESC") & "(" & dr("ICC_ORGICDCODE").ToString.Trim & ")")
                         Else
-                            _sb.AppendLine(dr("ICD_DESC") & "(" & (dr("ICD_CODE")).ToString.Trim & ")")
+                            _sb.AppendLine(dr("ICD_DESC") & "(" & dr("ICD_CODE").ToString.Trim & ")")
                         End If
 
                     End If
@@ -275,18 +275,17 @@ Partial Class NS_NSBedSoresentryform
     Private Function SaveBedSoresDetails() As Boolean
         Dim objBedSores As New Cylaza.Sysatro.CAS.Domain.NSBedSoresentryformBLL
         Dim objBedSoresDto As New Cylaza.Sysatro.CAS.Core.NSBedSoresentryformDto
-        Dim flag As Boolean
         ' This method has no Try. A missing PT_NO, IpNo or DoCode request value, or a missing
         ' UserCode or hocode session entry, throws here before anything is saved. Request lookups
         ' ignore case, so "PT_NO" finds the same value as "Pt_No".
-        objBedSoresDto.PT_NO = Request("PT_NO").ToString.Trim
-        objBedSoresDto.IP_NO = Request("IpNo").ToString.Trim
+        objBedSoresDto.PT_NO = Request("PT_NO").Trim
+        objBedSoresDto.IP_NO = Request("IpNo").Trim
         objBedSoresDto.UserCode = Session("UserCode").ToString.Trim
         objBedSoresDto.MultiHospitalCode = Session("hocode").ToString
-        objBedSoresDto.DoCode = Request("DoCode").ToString.Trim
-        objBedSoresDto.Diagnosis = txtDiagnosis.Value.Trim.ToString
-        objBedSoresDto.HistoryofPatient = txtHistory.Value.ToString.Trim
-        objBedSoresDto.BradenScore = txtBradenScore.Value.ToString.Trim
+        objBedSoresDto.DoCode = Request("DoCode").Trim
+        objBedSoresDto.Diagnosis = txtDiagnosis.Value.Trim
+        objBedSoresDto.HistoryofPatient = txtHistory.Value.Trim
+        objBedSoresDto.BradenScore = txtBradenScore.Value.Trim
         ' Needs a selected item. ClearControls selects "2" on the first load and on a new entry,
         ' so SelectedItem is set unless a loaded record held a value that is not in the list.
         objBedSoresDto.DailySkinInspect = RBtn_DailyskinInspec.SelectedItem.Value
@@ -304,7 +303,7 @@ Partial Class NS_NSBedSoresentryform
         objBedSoresDto.ElbowLT = IIf(chkelbowLT.Checked = True, "1", "0")
         objBedSoresDto.Length = txtlength.Value.Trim
         objBedSoresDto.Width = txtwidth.Value.Trim
-        objBedSoresDto.Pressureulcer = txtulcer.Value.ToString.Trim
+        objBedSoresDto.Pressureulcer = txtulcer.Value.Trim
         objBedSoresDto.Stage1 = IIf(chkstage1.Checked = True, "1", "0")
         objBedSoresDto.Stage2 = IIf(chkstage2.Checked = True, "1", "0")
         objBedSoresDto.Stage3 = IIf(chkstage3.Checked = True, "1", "0")
@@ -315,23 +314,22 @@ Partial Class NS_NSBedSoresentryform
         objBedSoresDto.Intact = IIf(chkintact.Checked = True, "1", "0")
         objBedSoresDto.Swollen = IIf(chkswollen.Checked = True, "1", "0")
         objBedSoresDto.chkskinother = IIf(chkother.Checked = True, "1", "0")
-        objBedSoresDto.skinother = txtskinother.Value.ToString.Trim
+        objBedSoresDto.skinother = txtskinother.Value.Trim
         objBedSoresDto.Bedridden = IIf(chkbedridden.Checked = True, "1", "0")
         objBedSoresDto.MovmentRestriced = IIf(chkmovementRestricted.Checked = True, "1", "0")
         objBedSoresDto.UrinaryIncontinence = IIf(chkurinary.Checked = True, "1", "0")
         objBedSoresDto.Nutrition = IIf(chknutrition.Checked = True, "1", "0")
         objBedSoresDto.PronounceBony = IIf(chkpronounce.Checked = True, "1", "0")
         objBedSoresDto.ChkContFactOther = IIf(chkanyother.Checked = True, "1", "0")
-        objBedSoresDto.ContFactOther = txtchkanyother.Value.ToString.Trim
-        objBedSoresDto.PositionChanging = txtpositionchanging.Value.ToString.Trim
-        objBedSoresDto.PRD = txtPRD.Value.ToString.Trim
-        objBedSoresDto.PatientOutcome = txtpatientoutcome.Value.ToString.Trim
-        objBedSoresDto.anyother = txtAnyOther.Value.ToString.Trim
-        objBedSoresDto.slno = hdnslno.Value.ToString.Trim
+        objBedSoresDto.ContFactOther = txtchkanyother.Value.Trim
+        objBedSoresDto.PositionChanging = txtpositionchanging.Value.Trim
+        objBedSoresDto.PRD = txtPRD.Value.Trim
+        objBedSoresDto.PatientOutcome = txtpatientoutcome.Value.Trim
+        objBedSoresDto.anyother = txtAnyOther.Value.Trim
+        objBedSoresDto.slno = hdnslno.Value.Trim
         ' hdnedit gives the save mode: "S" on a first load or a new entry, "E" after an earlier
         ' entry has been opened. In "E" mode, hdnslno names the entry being saved.
-        flag = objBedSores.SaveBedSoresDetails(objBedSoresDto, hdnedit.Value)
-        Return flag
+        Return objBedSores.SaveBedSoresDetails(objBedSoresDto, hdnedit.Value)
     End Function
 
     ''' <summary>
@@ -386,9 +384,8 @@ Partial Class NS_NSBedSoresentryform
         ' Only the first request sets new-entry mode, clears the form and loads the diagnosis.
         ' Postbacks keep whatever the user or an opened entry left in the controls.
         If Not IsPostBack Then
-            Dim genFun As New GenFunction
             hdnedit.Value = "S"
-            genFun.CheckSession()
+            _genFun.CheckSession()
             ClearControls()
             LoadDiagnosis()
 
@@ -460,7 +457,7 @@ Partial Class NS_NSBedSoresentryform
                 tabs.Visible = True
                 RptBedsoreDetails.Visible = False
                 ClearControls()
-                hdnslno.Value = slno.ToString.Trim
+                hdnslno.Value = slno.Trim
                 LoadBedSoresDetails(slno)
                 RunScript("$('#btnclose').hide();", True)
                 hdnedit.Value = "E"
