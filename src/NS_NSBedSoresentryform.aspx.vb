@@ -1,10 +1,8 @@
 Imports System.Web.UI.WebControls
-Imports System.Web.UI.ScriptManager
 Imports Cylaza
 Imports System.Web.UI
 Imports System.Data
 Imports System.Web
-Imports System.Reflection.MethodBase
 Imports System.Text
 
 
